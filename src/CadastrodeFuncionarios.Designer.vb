@@ -49,7 +49,7 @@ Partial Class CadastrodeFuncionarios
         Me.PrintPreviewDialog1 = New System.Windows.Forms.PrintPreviewDialog()
         Me.PrintDocument1 = New System.Drawing.Printing.PrintDocument()
         Me.PrintDialog1 = New System.Windows.Forms.PrintDialog()
-        Me.txttelefone = New System.Windows.Forms.MaskedTextBox()
+        Me.txttelefone = New MaskedTextBoxKeyPress()
         Me.Novo = New System.Windows.Forms.ToolStripButton()
         Me.Limpar = New System.Windows.Forms.ToolStripButton()
         Me.Salvar = New System.Windows.Forms.ToolStripButton()
@@ -785,7 +785,7 @@ Partial Class CadastrodeFuncionarios
     Friend WithEvents PrintPreviewDialog1 As System.Windows.Forms.PrintPreviewDialog
     Friend WithEvents PrintDocument1 As System.Drawing.Printing.PrintDocument
     Friend WithEvents PrintDialog1 As System.Windows.Forms.PrintDialog
-    Friend WithEvents txttelefone As MaskedTextBox
+    Friend WithEvents txttelefone As MaskedTextBoxKeyPress
     Friend WithEvents Novo As ToolStripButton
     Friend WithEvents Limpar As ToolStripButton
     Friend WithEvents Salvar As ToolStripButton
