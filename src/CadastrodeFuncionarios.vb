@@ -215,14 +215,15 @@ Public Class CadastrodeFuncionarios
 
         EMpresas = OEmpresas.ConsultarEmpresaPorCódigo(CódigoDaEmpresa)
         If EMpresas Is Nothing Then
-            ' Falls back to company 1. If that is also missing the program ends, and the message
-            ' still shows the code that was asked for.
+            ' Falls back to company 1, which AbreBancoDados then opens. If that is also missing the
+            ' program ends, and the message still shows the code that was asked for.
             MsgBox("Empresa " & CódigoDaEmpresa & " não localizada, configurando empresa padrão(1).", MsgBoxStyle.Critical)
             EMpresas = OEmpresas.ConsultarEmpresaPorCódigo(1)
             If EMpresas Is Nothing Then
                 MsgBox("Empresa " & CódigoDaEmpresa & " não localizada.", MsgBoxStyle.Critical)
                 End
             End If
+            CódigoDaEmpresa = "1"
         End If
 
         If EMpresas.TipoBcoDados = "SQL" Then
@@ -494,8 +495,8 @@ Public Class CadastrodeFuncionarios
     End Sub
 
     ''' <summary>
-    ''' Only the fields below are cleared. Salary, additional pay, dates, notes and CPF keep what is
-    ''' on screen and go into the INSERT.
+    ''' Clears every field, as FuncaoLimparTela does, so that nothing of the record on screen goes
+    ''' into the INSERT.
     ''' </summary>
     Private Sub FuncaoNovo()
         Tela = "Novo"
@@ -511,6 +512,15 @@ Public Class CadastrodeFuncionarios
         txtbairro.Text = ""
         txtcomissao.Text = ""
         txtuf.Text = ""
+        txtSalário.Text = ""
+        txtAdicional.Text = ""
+        txtDataAmissão.Text = ""
+        txtDataDemissão.Text = ""
+        txtÚltimaFérias.Text = ""
+        txtPróximaFérias.Text = ""
+        txtDataNascto.Text = ""
+        txtCPF.Text = ""
+        txtObs.Text = ""
         txtnomecompleto.Focus()
         Salvar.Enabled = True
         Excluir.Enabled = False
@@ -572,17 +582,18 @@ Public Class CadastrodeFuncionarios
                    & "Cargo = '" & SemAspas(Trim(txtrgcargo.Text)) & "',"
             Sql = Sql & "Estado = '" & SemAspas(Trim(txtuf.Text)) & "',Bairro = '" & SemAspas(Trim(txtbairro.Text)) & "',Cidade = '" & SemAspas(Trim(txtcidade.Text)) & "',Telefone = '" & SemAspas(Trim(txttelefone.Text)) & "',"
             If TipoBcoDados = "SQL" Then
-                ' SQL Server expects a dot as the decimal mark. Salary drops thousands dots and
-                ' then turns the comma into a dot ("1.234,50" becomes "1234.50"). Commission only
-                ' swaps the comma ("12,50" becomes "12.50").
+                ' SQL Server expects a dot as the decimal mark. Salary and additional pay drop
+                ' thousands dots and then turn the comma into a dot ("1.234,50" becomes
+                ' "1234.50"). Commission only swaps the comma ("12,50" becomes "12.50").
                 Sql = Sql & "Comissão = '" & SemAspas(Trim(txtcomissao.Text.Replace(",", "."))) & "',nome = '" & SemAspas(Trim(txtapelido.Text)) & "',salario='" & SemAspas(txtSalário.Text.Replace(".", "").Replace(",", ".")) & "',"
+                Sql = Sql & "adicionais='" & SemAspas(txtAdicional.Text.Replace(".", "").Replace(",", ".")) & "',"
             Else
                 ' On Access the screen text is stored as typed, with the local decimal comma.
                 Sql = Sql & "Comissão = '" & SemAspas(Trim(txtcomissao.Text)) & "',nome = '" & SemAspas(Trim(txtapelido.Text)) & "',salario='" & SemAspas(txtSalário.Text) & "',"
+                Sql = Sql & "adicionais='" & SemAspas(txtAdicional.Text) & "',"
             End If
 
 
-            ' The UPDATE sets no adicionais column; only the INSERT writes it.
             Sql = Sql & "DataProximaFerias='" & SemAspas(txtPróximaFérias.Text) & "',DataUltimaFerias='" & SemAspas(txtÚltimaFérias.Text) & "',DataDemissao='" & SemAspas(txtDataDemissão.Text) & "',DataAdmissao='"
             Sql = Sql & SemAspas(txtDataAmissão.Text) & "',OBS='" & SemAspas(txtObs.Text) & "',Nascto='" & SemAspas(txtDataNascto.Text) & "',CPF='" & SemAspas(txtCPF.Text) & "'"
             Sql = Sql & " Where código = " & CInt(Val(Trim(txtcodigo.Text)))
