@@ -1,11 +1,11 @@
 #!/usr/bin/env bash
 # Stands in for the part of the larger program that sets companies up. It makes empresa.mdb
-# (SQLite, read through the OleDb stand-in) in the program's folder from src/Banco/Empresas.sql and
-# records a company in it.
+# (SQLite, read through the OleDb stand-in) in the program's folder from src/Banco/Empresas.sql,
+# records a company in it, and records that company as the one in use in the settings that the
+# program reads with GetSetting (Mono keeps them under ~/.mono/registry).
 #   empresa.sh FOLDER
 #     company 1, an Access company whose data are FOLDER/dados.mdb, made from
-#     src/Banco/vendedores.sql; it is also recorded as the company in use, in the settings that
-#     the program reads with GetSetting (Mono keeps them under ~/.mono/registry).
+#     src/Banco/vendedores.sql.
 #   empresa.sh FOLDER CODE SERVER DATABASE USER PASSWORD
 #     an SQL Server company kept on this machine's PostgreSQL: makes the role USER with PASSWORD
 #     and the database DATABASE with the vendedores table, and records the company with
@@ -20,9 +20,6 @@ if [ $# -eq 1 ]; then
   [ -f "$pasta/dados.mdb" ] || sqlite3 "$pasta/dados.mdb" < "$banco/vendedores.sql"
   sqlite3 "$pasta/empresa.mdb" ".parameter set @banco \"$(texto "$pasta/dados.mdb")\"" \
     "insert or replace into Empresas (Código, TipoBcoDados, BancoDeDados) values (1, 'ACCESS', @banco)"
-  registro="$HOME/.mono/registry/CurrentUser/software/vb and vba program settings/garmevio/empresa"
-  mkdir -p "$registro"
-  echo '<values><value name="CódigoDaEmpresa" type="string">1</value></values>' > "$registro/values.xml"
 else
   codigo=$2 servidor=$3 nome=$4 usuario=$5 senha=$6
   psql() { runuser -u postgres -- psql -v ON_ERROR_STOP=1 -q -v usuario="$usuario" -v senha="$senha" -v nome="$nome" "$@"; }
@@ -43,3 +40,6 @@ SQL
     ".parameter set @senha \"$(texto "$(printf %s "$senha" | tr '!-~' 'P-~!-O')")\"" \
     "insert or replace into Empresas (Código, TipoBcoDados, Servidor, NomeDoBanco, Usuario, Senha) values (@codigo, 'SQL', @servidor, @nome, @usuario, @senha)"
 fi
+registro="$HOME/.mono/registry/CurrentUser/software/vb and vba program settings/garmevio/empresa"
+mkdir -p "$registro"
+echo "<values><value name=\"CódigoDaEmpresa\" type=\"string\">${2:-1}</value></values>" > "$registro/values.xml"
