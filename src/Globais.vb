@@ -31,6 +31,29 @@ Public Module Globais
     End Function
 
     ''' <summary>
+    ''' The employees of the open company, ordered by full name: the code, full name, nickname,
+    ''' phone, position and commission of each, as text.
+    ''' </summary>
+    Public Function LerFuncionarios() As List(Of String())
+        Dim Funcionarios As New List(Of String())
+        Dim Conex As New OleDb.OleDbConnection(ConnectionString)
+        Dim Comando As New OleDb.OleDbCommand("select * from vendedores order by NomeCompleto", Conex)
+        Try
+            Conex.Open()
+            Dim Leitor As OleDb.OleDbDataReader = Comando.ExecuteReader(CommandBehavior.CloseConnection)
+            Do While Leitor.Read
+                Funcionarios.Add({Leitor("código") & "", Leitor("NomeCompleto") & "", Leitor("nome") & "", Leitor("Telefone") & "",
+                                  Leitor("Cargo") & "", If(IsDBNull(Leitor("comissão")), "", Format(Leitor("comissão"), "###,##0.00"))})
+            Loop
+        Catch ex As Exception
+            MsgBox("Erro Durante Leitura da Tabela Vendedores: " & ex.Message, MsgBoxStyle.Critical, "Garmevio")
+        Finally
+            Conex.Close()
+        End Try
+        Return Funcionarios
+    End Function
+
+    ''' <summary>
     ''' Turns each printable character (! to ~) half way round that range, so that a second call
     ''' gives back the first text: a company's Senha holds CripSenha(password).
     ''' </summary>

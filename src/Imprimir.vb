@@ -8,25 +8,12 @@ Public Class Imprimir
     Private fonteNormal As New Font("Microsoft Sans Serif", 8)
     Private RelatorioTitulo As String = "Relação de Funcionários"
     ' Each line: code, full name, nickname, phone, position and commission.
-    Private Linhas As New List(Of String())
+    Private Linhas As List(Of String())
     ' Where each column starts, as a share of the page's width.
     Private Colunas() As Single = {0, 0.08, 0.42, 0.6, 0.8, 0.92}
 
     Private Sub Imprimir_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
-        Dim Conex As New OleDb.OleDbConnection(ConnectionString)
-        Dim Comando As New OleDb.OleDbCommand("select * from vendedores order by NomeCompleto", Conex)
-        Try
-            Conex.Open()
-            Dim Leitor As OleDb.OleDbDataReader = Comando.ExecuteReader(CommandBehavior.CloseConnection)
-            Do While Leitor.Read
-                Linhas.Add({Leitor("código") & "", Leitor("NomeCompleto") & "", Leitor("nome") & "", Leitor("Telefone") & "",
-                            Leitor("Cargo") & "", If(IsDBNull(Leitor("comissão")), "", Format(Leitor("comissão"), "###,##0.00"))})
-            Loop
-        Catch ex As Exception
-            MsgBox("Erro Durante Leitura da Tabela Vendedores: " & ex.Message, MsgBoxStyle.Critical, "Garmevio")
-        Finally
-            Conex.Close()
-        End Try
+        Linhas = LerFuncionarios()
     End Sub
 
     Private Sub Documento_BeginPrint(sender As Object, e As Printing.PrintEventArgs) Handles Documento.BeginPrint

@@ -1,21 +1,10 @@
 Public Class ProcuradeFuncionarios
-    ' Code, full name, nickname and phone of each employee, as read when the screen opened.
-    Private Funcionarios As New List(Of String())
+    ' The employees as read when the screen opened; the list shows the code, full name, nickname
+    ' and phone of each.
+    Private Funcionarios As List(Of String())
 
     Private Sub ProcuradeFuncionarios_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
-        Dim Conex As New OleDb.OleDbConnection(ConnectionString)
-        Dim Comando As New OleDb.OleDbCommand("select código, NomeCompleto, nome, Telefone from vendedores order by NomeCompleto", Conex)
-        Try
-            Conex.Open()
-            Dim Leitor As OleDb.OleDbDataReader = Comando.ExecuteReader(CommandBehavior.CloseConnection)
-            Do While Leitor.Read
-                Funcionarios.Add({Leitor("código") & "", Leitor("NomeCompleto") & "", Leitor("nome") & "", Leitor("Telefone") & ""})
-            Loop
-        Catch ex As Exception
-            MsgBox("Erro Durante Leitura da Tabela Vendedores: " & ex.Message, MsgBoxStyle.Critical, "Garmevio")
-        Finally
-            Conex.Close()
-        End Try
+        Funcionarios = LerFuncionarios()
         ListarFuncionarios()
     End Sub
 
@@ -26,7 +15,7 @@ Public Class ProcuradeFuncionarios
         lvFuncionarios.Items.Clear()
         For Each Funcionario In Funcionarios
             If Funcionario(1).IndexOf(Trim(txtNome.Text), StringComparison.CurrentCultureIgnoreCase) >= 0 Then
-                lvFuncionarios.Items.Add(New ListViewItem(Funcionario))
+                lvFuncionarios.Items.Add(New ListViewItem(Funcionario.Take(4).ToArray()))
             End If
         Next
         If lvFuncionarios.Items.Count > 0 Then lvFuncionarios.Items(0).Selected = True
