@@ -11,11 +11,6 @@ Public Class CadastroTests
                  código, nome, nome.Split(" "c)(0), telefone, salario)
     End Sub
 
-    Private Shared Sub Localizar(ByVal tela As CadastrodeFuncionarios, ByVal código As String)
-        tela.txtcodigo.Text = código
-        Digitar(tela.txtcodigo, ChrW(13))
-    End Sub
-
     <Fact>
     Public Sub AbreParaAEmpresa1EMontaAConexaoComOBancoDela()
         NaTela(Sub()
@@ -24,6 +19,13 @@ Public Class CadastroTests
                    Assert.Contains("Data Source=" & Pasta & "dados.mdb;", ConnectionString)
                    Assert.Empty(Mensagens)
                End Sub)
+
+        IO.File.Delete(Pasta & "dados.mdb")
+        NaTela(Sub()
+                   Cadastro()
+                   Assert.True(False, "O cadastro abriu sem o banco de dados.")
+               End Sub, DialogResult.Abort)
+        Assert.Equal({"Atenção! Banco de Dados: \" & Pasta & "dados.mdb, Não Encontrado."}, Mensagens)
     End Sub
 
     <Fact>

@@ -133,6 +133,12 @@ Public Module Programa
         Return Tecla
     End Function
 
+    ''' <summary>Types an employee's code and Enter.</summary>
+    Public Sub Localizar(ByVal tela As CadastrodeFuncionarios, ByVal código As String)
+        tela.txtcodigo.Text = código
+        Digitar(tela.txtcodigo, ChrW(13))
+    End Sub
+
     ''' <summary>Presses a function key on a form.</summary>
     Public Sub Pressionar(ByVal tela As Form, ByVal tecla As Keys)
         GetType(Control).GetMethod("OnKeyDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(tela, {New KeyEventArgs(tecla)})

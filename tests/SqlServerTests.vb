@@ -21,26 +21,31 @@ Public Class SqlServerTests
     End Sub
 
     <Fact>
-    Public Sub LocalizaAtualizaEExcluiPeloRamoSql()
+    Public Sub GravaLocalizaAtualizaEExcluiPeloRamoSql()
         EmpresaSql(SenhaSql)
-        ExecutarSql("insert into vendedores (código, NomeCompleto, comissão, salario, adicionais) values (?, ?, 2.5, 1000, 10)", 8, "Ana Lima")
         NaTela(Sub()
                    Dim Tela = Cadastro()
-                   Tela.txtcodigo.Text = "8"
-                   Digitar(Tela.txtcodigo, ChrW(13))
+                   Pressionar(Tela, Keys.F2)
+                   Tela.txtnomecompleto.Text = "Ana Lima"
+                   Tela.txtcomissao.Text = "2"
+                   Tela.txtSalário.Text = "1000"
+                   Tela.txtAdicional.Text = "10"
+                   Pressionar(Tela, Keys.F10)
+                   Tela.Limpar.PerformClick()
+                   Localizar(Tela, "1")
                    Assert.Equal("1.000,00", Tela.txtSalário.Text)
                    Tela.txtSalário.Text = "1.234,50"
                    Tela.txtAdicional.Text = "1.000,25"
                    Tela.Salvar.PerformClick()
+                   Assert.Equal(1234.5D, CDec(ExecutarSql("select salario from vendedores where código = 1")))
                    Tela.Limpar.PerformClick()
-                   Tela.txtcodigo.Text = "8"
-                   Digitar(Tela.txtcodigo, ChrW(13))
+                   Localizar(Tela, "1")
                    Assert.Equal("1.234,50", Tela.txtSalário.Text)
                    Assert.Equal("1.000,25", Tela.txtAdicional.Text)
-                   Assert.Equal("2,50", Tela.txtcomissao.Text)
+                   Assert.Equal("2,00", Tela.txtcomissao.Text)
                    Tela.Excluir.PerformClick()
-               End Sub, DialogResult.OK, DialogResult.Yes)
-        Assert.Equal("Registro Excluido Com Sucesso.", Mensagens.Last())
+               End Sub, DialogResult.OK, DialogResult.OK, DialogResult.Yes)
+        Assert.Equal({"Registro Salvo Com Sucesso.", "Registro Atualizado Com Sucesso.", "Confirma Exclusão do Funcionario: Ana Lima ?", "Registro Excluido Com Sucesso."}, Mensagens)
         Assert.Equal(0L, ExecutarSql("select count(*) from vendedores"))
     End Sub
 End Class
