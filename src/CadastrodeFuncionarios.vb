@@ -495,12 +495,13 @@ Public Class CadastrodeFuncionarios
     End Sub
 
     ''' <summary>
-    ''' Clears every field, as FuncaoLimparTela does, so that nothing of the record on screen goes
-    ''' into the INSERT.
+    ''' Clears the screen as Limpar does, so that nothing of the record on screen goes into the
+    ''' INSERT.
     ''' </summary>
     Private Sub FuncaoNovo()
         Tela = "Novo"
         Salvar.Visible = True
+        FuncaoLimparTela()
         txtcodigo.Enabled = False
         txtcodigo.Text = ""
         txtnomecompleto.Text = ""
@@ -512,15 +513,6 @@ Public Class CadastrodeFuncionarios
         txtbairro.Text = ""
         txtcomissao.Text = ""
         txtuf.Text = ""
-        txtSalário.Text = ""
-        txtAdicional.Text = ""
-        txtDataAmissão.Text = ""
-        txtDataDemissão.Text = ""
-        txtÚltimaFérias.Text = ""
-        txtPróximaFérias.Text = ""
-        txtDataNascto.Text = ""
-        txtCPF.Text = ""
-        txtObs.Text = ""
         txtnomecompleto.Focus()
         Salvar.Enabled = True
         Excluir.Enabled = False
