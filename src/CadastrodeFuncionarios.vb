@@ -96,7 +96,7 @@ Public Class CadastrodeFuncionarios
                     txtcomissao.Text = ""
                 Else
                     ' Format follows the current culture. Under pt-BR 1234.5 shows as "1.234,50",
-                    ' which the SQL Server UPDATE turns back into "1234.50".
+                    ' which the SQL Server INSERT and UPDATE turn back into "1234.50".
                     txtcomissao.Text = Format(MyDR("comissão"), "###,##0.00")
                 End If
 
@@ -531,9 +531,11 @@ Public Class CadastrodeFuncionarios
     Private Sub FuncaoSalvar()
 
         If Trim(txtcomissao.Text) = "" Then
-            ' An empty commission is stored as 0.
+            ' An empty commission, salary or additional pay is stored as 0.
             txtcomissao.Text = 0
         End If
+        If Trim(txtSalário.Text) = "" Then txtSalário.Text = 0
+        If Trim(txtAdicional.Text) = "" Then txtAdicional.Text = 0
         If Trim(txtapelido.Text) = "" Then
             ' An empty nickname takes the trimmed full name.
             txtapelido.Text = Trim(txtnomecompleto.Text)
@@ -545,11 +547,19 @@ Public Class CadastrodeFuncionarios
             ' there.
             UltimoCodigo()
             Sql = "INSERT INTO [vendedores](código , nomecompleto , nome , Telefone , cidade , estado , cargo , bairro , endereco , comissão,DataProximaFerias,DataUltimaFerias,DataDemissao,DataAdmissao,Obs,Nascto,CPF,salario,adicionais )"
-            ' Every value, the code and the numbers included, is sent as a quoted text literal.
+            ' Every value, the code and the numbers included, is sent as a quoted text literal. As in
+            ' the UPDATE, SQL Server gets the amounts with a dot as the decimal mark ("1.234,50"
+            ' becomes "1234.50", "12,50" becomes "12.50"); Access gets them as typed.
+            Dim Comissao As String = Trim(txtcomissao.Text), Salario As String = txtSalário.Text, Adicional As String = txtAdicional.Text
+            If TipoBcoDados = "SQL" Then
+                Comissao = Comissao.Replace(",", ".")
+                Salario = Salario.Replace(".", "").Replace(",", ".")
+                Adicional = Adicional.Replace(".", "").Replace(",", ".")
+            End If
             Sql = Sql & " values ('" & SemAspas(Trim(txtcodigo.Text)) & "','" & SemAspas(Trim(txtnomecompleto.Text)) & "','" & SemAspas(Trim(txtapelido.Text)) & "','" & SemAspas(Trim(txttelefone.Text)) & "','"
             Sql = Sql & SemAspas(Trim(txtcidade.Text)) & "','" & SemAspas(Trim(txtuf.Text)) & "','" & SemAspas(Trim(txtrgcargo.Text)) & "','" & SemAspas(Trim(txtbairro.Text)) & "','" & SemAspas(Trim(txtendereco.Text)) & "','"
-            Sql = Sql & SemAspas(Trim(txtcomissao.Text)) & "','" & SemAspas(txtPróximaFérias.Text) & "','" & SemAspas(txtÚltimaFérias.Text) & "','" & SemAspas(txtDataDemissão.Text) & "','" & SemAspas(txtDataAmissão.Text) & "','"
-            Sql = Sql & SemAspas(txtObs.Text.Trim) & "','" & SemAspas(txtDataNascto.Text) & "','" & SemAspas(txtCPF.Text) & "','" & SemAspas(txtSalário.Text) & "','" & SemAspas(txtAdicional.Text) & "')"
+            Sql = Sql & SemAspas(Comissao) & "','" & SemAspas(txtPróximaFérias.Text) & "','" & SemAspas(txtÚltimaFérias.Text) & "','" & SemAspas(txtDataDemissão.Text) & "','" & SemAspas(txtDataAmissão.Text) & "','"
+            Sql = Sql & SemAspas(txtObs.Text.Trim) & "','" & SemAspas(txtDataNascto.Text) & "','" & SemAspas(txtCPF.Text) & "','" & SemAspas(Salario) & "','" & SemAspas(Adicional) & "')"
             Conexao = New OleDb.OleDbConnection(ConnectionString)
             Conexao.Open()
             cmd = New OleDb.OleDbCommand(Sql, Conexao)

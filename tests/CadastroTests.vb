@@ -73,7 +73,7 @@ Public Class CadastroTests
                    Localizar(Tela, "42")
                    Assert.Equal("2.000,00", Tela.txtSalário.Text)
                    Assert.Equal("0,00", Tela.txtcomissao.Text)
-                   Assert.Equal("", Tela.txtAdicional.Text)
+                   Assert.Equal("0,00", Tela.txtAdicional.Text)
                End Sub)
     End Sub
 

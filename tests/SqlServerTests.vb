@@ -27,13 +27,15 @@ Public Class SqlServerTests
                    Dim Tela = Cadastro()
                    Pressionar(Tela, Keys.F2)
                    Tela.txtnomecompleto.Text = "Ana Lima"
-                   Tela.txtcomissao.Text = "2"
-                   Tela.txtSalário.Text = "1000"
-                   Tela.txtAdicional.Text = "10"
+                   Tela.txtcomissao.Text = "4,25"
+                   Tela.txtSalário.Text = "3.200,00"
                    Pressionar(Tela, Keys.F10)
+                   Assert.Equal(4.25D, CDec(ExecutarSql("select comissão from vendedores where código = 1")))
+                   Assert.Equal(3200D, CDec(ExecutarSql("select salario from vendedores where código = 1")))
+                   Assert.Equal(0D, CDec(ExecutarSql("select adicionais from vendedores where código = 1")))
                    Tela.Limpar.PerformClick()
                    Localizar(Tela, "1")
-                   Assert.Equal("1.000,00", Tela.txtSalário.Text)
+                   Assert.Equal("3.200,00", Tela.txtSalário.Text)
                    Tela.txtSalário.Text = "1.234,50"
                    Tela.txtAdicional.Text = "1.000,25"
                    Tela.Salvar.PerformClick()
@@ -42,7 +44,7 @@ Public Class SqlServerTests
                    Localizar(Tela, "1")
                    Assert.Equal("1.234,50", Tela.txtSalário.Text)
                    Assert.Equal("1.000,25", Tela.txtAdicional.Text)
-                   Assert.Equal("2,00", Tela.txtcomissao.Text)
+                   Assert.Equal("4,25", Tela.txtcomissao.Text)
                    Tela.Excluir.PerformClick()
                End Sub, DialogResult.OK, DialogResult.OK, DialogResult.Yes)
         Assert.Equal({"Registro Salvo Com Sucesso.", "Registro Atualizado Com Sucesso.", "Confirma Exclusão do Funcionario: Ana Lima ?", "Registro Excluido Com Sucesso."}, Mensagens)
