@@ -30,7 +30,7 @@ Public Module Programa
     ''' <summary>Company 1, and company 2 on the local PostgreSQL as an SQL Server company in use.</summary>
     Public Sub EmpresaSql(ByVal senha As String)
         EmpresaAccess()
-        Script(Pasta, "2", "localhost", BancoSql, "garmevio_teste", SenhaSql)
+        Script(Pasta, "2", "localhost", BancoSql, "funcionarios_teste", SenhaSql)
         Executar("update Empresas set Senha = ? where Código = 2", CripSenha(senha))
         ExecutarSql("delete from vendedores")
     End Sub
@@ -56,7 +56,7 @@ Public Module Programa
                                                                 Numero += 1
                                                                 Return "@p" & Numero
                                                             End Function)
-        Return Valor(New NpgsqlConnection("Host=localhost;Database=" & BancoSql & ";Username=garmevio_teste;Password=" & SenhaSql), sql, valores)
+        Return Valor(New NpgsqlConnection("Host=localhost;Database=" & BancoSql & ";Username=funcionarios_teste;Password=" & SenhaSql), sql, valores)
     End Function
 
     Private Function Valor(ByVal conexao As DbConnection, ByVal sql As String, ByVal valores() As Object) As Object

@@ -17,7 +17,7 @@ Public Class SqlServerTests
                    Cadastro()
                    Assert.True(False, "A senha errada abriu o cadastro.")
                End Sub, DialogResult.Abort)
-        Assert.Equal({"28P01: password authentication failed for user ""garmevio_teste"""}, Mensagens)
+        Assert.Equal({"28P01: password authentication failed for user ""funcionarios_teste"""}, Mensagens)
     End Sub
 
     <Fact>
