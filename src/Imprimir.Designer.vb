@@ -1,6 +1,6 @@
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()>
 Partial Class Imprimir
-    Inherits System.Windows.Forms.PrintPreviewDialog
+    Inherits PrintPreviewDialogPrint
 
     'Descartar substituições de formulário para limpar a lista de componentes.
     <System.Diagnostics.DebuggerNonUserCode()>

@@ -30,10 +30,10 @@ Public Class Imprimir
         Dim PosicaoDaLinha As Single = Margens.Top
         e.Graphics.DrawString(RelatorioTitulo, fonteTitulo, Brushes.Black, Margens.Left, PosicaoDaLinha)
         PosicaoDaLinha += fonteTitulo.GetHeight(e.Graphics) * 2
-        ImprimirLinha(e, {"Código", "Nome Completo", "Apelido", "Telefone", "Cargo", "Comissão"}, PosicaoDaLinha, AlturaLinha)
+        ImprimirLinha(e, {"Código", "Nome Completo", "Apelido", "Telefone", "Cargo", "Comissão"}, PosicaoDaLinha)
         PosicaoDaLinha += AlturaLinha * 1.5F
         Do While LinhaAtual < Linhas.Count AndAlso PosicaoDaLinha + AlturaLinha <= Margens.Bottom - AlturaLinha * 2
-            ImprimirLinha(e, Linhas(LinhaAtual), PosicaoDaLinha, AlturaLinha)
+            ImprimirLinha(e, Linhas(LinhaAtual), PosicaoDaLinha)
             PosicaoDaLinha += AlturaLinha
             LinhaAtual += 1
         Loop
@@ -42,13 +42,17 @@ Public Class Imprimir
         e.HasMorePages = LinhaAtual < Linhas.Count
     End Sub
 
-    Private Sub ImprimirLinha(e As Printing.PrintPageEventArgs, Campos() As String, PosicaoDaLinha As Single, AlturaLinha As Single)
+    Private Sub ImprimirLinha(e As Printing.PrintPageEventArgs, Campos() As String, PosicaoDaLinha As Single)
         Dim Margens As Rectangle = e.MarginBounds
         For I As Integer = 0 To Campos.Length - 1
             Dim Fim As Single = If(I = Campos.Length - 1, 1, Colunas(I + 1))
-            e.Graphics.DrawString(Campos(I), fonteNormal, Brushes.Black,
-                                  New RectangleF(Margens.Left + Colunas(I) * Margens.Width, PosicaoDaLinha,
-                                                 (Fim - Colunas(I)) * Margens.Width, AlturaLinha))
+            ' Mono's printer graphics print nothing of text drawn into a rectangle away from the
+            ' page's corner, so each cell is drawn at a point and cut to its column's width.
+            Dim Texto As String = Campos(I)
+            Do While Texto <> "" AndAlso e.Graphics.MeasureString(Texto, fonteNormal).Width > (Fim - Colunas(I)) * Margens.Width
+                Texto = Texto.Substring(0, Texto.Length - 1)
+            Loop
+            e.Graphics.DrawString(Texto, fonteNormal, Brushes.Black, Margens.Left + Colunas(I) * Margens.Width, PosicaoDaLinha)
         Next
     End Sub
 End Class
