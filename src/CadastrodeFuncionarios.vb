@@ -467,8 +467,8 @@ Public Class CadastrodeFuncionarios
         If MsgBox("Confirma Exclusão do Funcionario: " & txtnomecompleto.Text & " ?", 36, "Garmevio") = vbNo Then
             Exit Sub
         End If
+        Dim db As OleDb.OleDbConnection = New OleDb.OleDbConnection(ConnectionString)
         Try
-            Dim db As OleDb.OleDbConnection = New OleDb.OleDbConnection(ConnectionString)
             If db.State = ConnectionState.Closed Then
                 db.Open()
             End If
@@ -487,7 +487,7 @@ Public Class CadastrodeFuncionarios
         Catch ex As Exception
             MsgBox("Erro ao Excluir Registro da Tabela Vendedores: " & ex.Message.ToString)
         End Try
-        Conexao.Close()
+        db.Close()
 
 
         ' The screen is cleared whether or not the delete succeeded.
@@ -549,10 +549,10 @@ Public Class CadastrodeFuncionarios
             Sql = "INSERT INTO [vendedores](código , nomecompleto , nome , Telefone , cidade , estado , cargo , bairro , endereco , comissão,DataProximaFerias,DataUltimaFerias,DataDemissao,DataAdmissao,Obs,Nascto,CPF,salario,adicionais )"
             ' Every value, the code and the numbers included, is sent as a quoted text literal. As in
             ' the UPDATE, SQL Server gets the amounts with a dot as the decimal mark ("1.234,50"
-            ' becomes "1234.50", "12,50" becomes "12.50"); Access gets them as typed.
+            ' becomes "1234.50"); Access gets them as typed.
             Dim Comissao As String = Trim(txtcomissao.Text), Salario As String = txtSalário.Text, Adicional As String = txtAdicional.Text
             If TipoBcoDados = "SQL" Then
-                Comissao = Comissao.Replace(",", ".")
+                Comissao = Comissao.Replace(".", "").Replace(",", ".")
                 Salario = Salario.Replace(".", "").Replace(",", ".")
                 Adicional = Adicional.Replace(".", "").Replace(",", ".")
             End If
@@ -565,6 +565,8 @@ Public Class CadastrodeFuncionarios
             cmd = New OleDb.OleDbCommand(Sql, Conexao)
             Try
                 cmd.ExecuteNonQuery()
+                ' The record now exists under txtcodigo, so saving again updates it.
+                Tela = "Editar"
                 MsgBox("Registro Salvo Com Sucesso.", MsgBoxStyle.Information, "Garmevio")
                 txtnomecompleto.Focus()
             Catch ex As Exception
@@ -584,10 +586,10 @@ Public Class CadastrodeFuncionarios
                    & "Cargo = '" & SemAspas(Trim(txtrgcargo.Text)) & "',"
             Sql = Sql & "Estado = '" & SemAspas(Trim(txtuf.Text)) & "',Bairro = '" & SemAspas(Trim(txtbairro.Text)) & "',Cidade = '" & SemAspas(Trim(txtcidade.Text)) & "',Telefone = '" & SemAspas(Trim(txttelefone.Text)) & "',"
             If TipoBcoDados = "SQL" Then
-                ' SQL Server expects a dot as the decimal mark. Salary and additional pay drop
-                ' thousands dots and then turn the comma into a dot ("1.234,50" becomes
-                ' "1234.50"). Commission only swaps the comma ("12,50" becomes "12.50").
-                Sql = Sql & "Comissão = '" & SemAspas(Trim(txtcomissao.Text.Replace(",", "."))) & "',nome = '" & SemAspas(Trim(txtapelido.Text)) & "',salario='" & SemAspas(txtSalário.Text.Replace(".", "").Replace(",", ".")) & "',"
+                ' SQL Server expects a dot as the decimal mark. Commission, salary and additional
+                ' pay drop thousands dots and then turn the comma into a dot ("1.234,50" becomes
+                ' "1234.50").
+                Sql = Sql & "Comissão = '" & SemAspas(Trim(txtcomissao.Text.Replace(".", "").Replace(",", "."))) & "',nome = '" & SemAspas(Trim(txtapelido.Text)) & "',salario='" & SemAspas(txtSalário.Text.Replace(".", "").Replace(",", ".")) & "',"
                 Sql = Sql & "adicionais='" & SemAspas(txtAdicional.Text.Replace(".", "").Replace(",", ".")) & "',"
             Else
                 ' On Access the screen text is stored as typed, with the local decimal comma.

@@ -65,8 +65,10 @@ Public Class CadastroTests
                    Tela.txtSalário.Text = "2.000,00"
                    Pressionar(Tela, Keys.F10)
                    Assert.Equal("42", Tela.txtcodigo.Text)
+                   Pressionar(Tela, Keys.F10)
                End Sub)
-        Assert.Equal({"Registro Salvo Com Sucesso."}, Mensagens)
+        Assert.Equal({"Registro Salvo Com Sucesso.", "Registro Atualizado Com Sucesso."}, Mensagens)
+        Assert.Equal(2L, Executar("select count(*) from vendedores"))
         Assert.Equal("João D'Ávila", Executar("select nome from vendedores where código = 42"))
         NaTela(Sub()
                    Dim Tela = Cadastro()
