@@ -176,7 +176,7 @@ Public Class CadastrodeFuncionarios
         ''' <summary>
         ''' Save and Delete stay off until a record is loaded or Novo is pressed.
         ''' </summary>
-        Private Sub Seguimento_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
+        Private Sub CadastrodeFuncionarios_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
         Salvar.Enabled = False
         Excluir.Enabled = False
 
