@@ -54,7 +54,7 @@ Partial Class CadastrodeFuncionarios
         Me.Limpar = New System.Windows.Forms.ToolStripButton()
         Me.Salvar = New System.Windows.Forms.ToolStripButton()
         Me.Excluir = New System.Windows.Forms.ToolStripButton()
-        Me.ExplorarTransp = New System.Windows.Forms.ToolStripButton()
+        Me.Explorar = New System.Windows.Forms.ToolStripButton()
         Me.Ajuda = New System.Windows.Forms.ToolStripButton()
         Me.btImprimir = New System.Windows.Forms.ToolStripButton()
         Me.Sair = New System.Windows.Forms.ToolStripButton()
@@ -359,15 +359,15 @@ Partial Class CadastrodeFuncionarios
         Me.Excluir.Text = "Excluir"
         Me.Excluir.ToolTipText = "Excluir Transportadora"
         '
-        'ExplorarTransp
+        'Explorar
         '
-        Me.ExplorarTransp.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
-        Me.ExplorarTransp.Image = CType(resources.GetObject("ExplorarTransp.Image"), System.Drawing.Image)
-        Me.ExplorarTransp.ImageTransparentColor = System.Drawing.Color.Magenta
-        Me.ExplorarTransp.Name = "ExplorarTransp"
-        Me.ExplorarTransp.Size = New System.Drawing.Size(36, 36)
-        Me.ExplorarTransp.Text = "Pesquisar Transportadoras"
-        Me.ExplorarTransp.ToolTipText = "Pesquisar Funcionários"
+        Me.Explorar.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
+        Me.Explorar.Image = CType(resources.GetObject("Explorar.Image"), System.Drawing.Image)
+        Me.Explorar.ImageTransparentColor = System.Drawing.Color.Magenta
+        Me.Explorar.Name = "Explorar"
+        Me.Explorar.Size = New System.Drawing.Size(36, 36)
+        Me.Explorar.Text = "Pesquisar Transportadoras"
+        Me.Explorar.ToolTipText = "Pesquisar Funcionários"
         '
         'Ajuda
         '
@@ -399,7 +399,7 @@ Partial Class CadastrodeFuncionarios
         'BarradeMenus
         '
         Me.BarradeMenus.ImageScalingSize = New System.Drawing.Size(32, 32)
-        Me.BarradeMenus.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.Novo, Me.Limpar, Me.Salvar, Me.Excluir, Me.ExplorarTransp, Me.Ajuda, Me.btImprimir, Me.Sair})
+        Me.BarradeMenus.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.Novo, Me.Limpar, Me.Salvar, Me.Excluir, Me.Explorar, Me.Ajuda, Me.btImprimir, Me.Sair})
         Me.BarradeMenus.Location = New System.Drawing.Point(0, 0)
         Me.BarradeMenus.Name = "BarradeMenus"
         Me.BarradeMenus.Size = New System.Drawing.Size(581, 39)
@@ -790,7 +790,7 @@ Partial Class CadastrodeFuncionarios
     Friend WithEvents Limpar As ToolStripButton
     Friend WithEvents Salvar As ToolStripButton
     Friend WithEvents Excluir As ToolStripButton
-    Friend WithEvents ExplorarTransp As ToolStripButton
+    Friend WithEvents Explorar As ToolStripButton
     Friend WithEvents Ajuda As ToolStripButton
     Friend WithEvents btImprimir As ToolStripButton
     Friend WithEvents Sair As ToolStripButton

@@ -384,7 +384,7 @@ Public Class CadastrodeFuncionarios
         Me.Close()
     End Sub
 
-    Private Sub ExplorarTransp_Click(sender As Object, e As EventArgs) Handles ExplorarTransp.Click
+    Private Sub Explorar_Click(sender As Object, e As EventArgs) Handles Explorar.Click
         ProcuradeFuncionarios.Show()
     End Sub
 
