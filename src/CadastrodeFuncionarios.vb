@@ -158,8 +158,7 @@ Public Class CadastrodeFuncionarios
                 Salvar.Enabled = True
                 Novo.Enabled = True
             Else
-                ' 64 is the information icon.
-                MsgBox("Funcionario Não Cadastrado.", 64, "Garmevio")
+                MsgBox("Funcionario Não Cadastrado.", MsgBoxStyle.Information, "Garmevio")
                 Exit Function
             End If
 
@@ -463,8 +462,7 @@ Public Class CadastrodeFuncionarios
         If Trim(txtcodigo.Text) = "" Or (Trim(txtcodigo.Text) <> "" And txtcodigo.Enabled = True) Then
             Exit Sub
         End If
-        ' 36 is Yes/No buttons plus the question icon.
-        If MsgBox("Confirma Exclusão do Funcionario: " & txtnomecompleto.Text & " ?", 36, "Garmevio") = vbNo Then
+        If MsgBox("Confirma Exclusão do Funcionario: " & txtnomecompleto.Text & " ?", MsgBoxStyle.YesNo Or MsgBoxStyle.Question, "Garmevio") = vbNo Then
             Exit Sub
         End If
         Dim db As OleDb.OleDbConnection = New OleDb.OleDbConnection(ConnectionString)
@@ -616,7 +614,7 @@ Public Class CadastrodeFuncionarios
         End If
     End Sub
     ''' <summary>
-    ''' Lets digits, comma, backspace (8), Enter (13) and space (32) through and returns 0 for
+    ''' Lets digits, comma, backspace, Enter and space through and returns 0 for
     ''' anything else. The dot is not allowed, so thousands separators cannot be typed.
     ''' </summary>
     Public Function SoNumeros(ByVal Keyascii As Short) As Short
@@ -627,11 +625,11 @@ Public Class CadastrodeFuncionarios
         End If
 
         Select Case Keyascii
-            Case 8
+            Case Keys.Back
                 SoNumeros = Keyascii
-            Case 13
+            Case Keys.Enter
                 SoNumeros = Keyascii
-            Case 32
+            Case Keys.Space
                 SoNumeros = Keyascii
 
         End Select
@@ -664,11 +662,11 @@ Public Class CadastrodeFuncionarios
 
             ' Only 8 to 11 digits are accepted. An empty number skips both checks.
             If Trim(TirarEspacosTel1) <> "" And Len(TirarEspacosTel1) <= 7 Then
-                MsgBox("Número de Telefone Incorreto (Menor que 8 Digitos).", 64, "Garmevio")
+                MsgBox("Número de Telefone Incorreto (Menor que 8 Digitos).", MsgBoxStyle.Information, "Garmevio")
                 Exit Sub
             End If
             If Trim(TirarEspacosTel1) <> "" And Len(TirarEspacosTel1) >= 12 Then
-                MsgBox("Número de Telefone Incorreto (Maior que 8 Digitos).", 64, "Garmevio")
+                MsgBox("Número de Telefone Incorreto (Maior que 8 Digitos).", MsgBoxStyle.Information, "Garmevio")
                 Exit Sub
             End If
             FormataTelefone(txttelefone.Text)
