@@ -77,7 +77,6 @@ Public Class CadastrodeFuncionarios
                 Else
                     txttelefone.Text = MyDR("Telefone")
                     ' FormataTelefone does nothing unless TipoTelefone is "Telefone1".
-                    TipoTelefone = ""
                     TipoTelefone = "Telefone1"
                     FormataTelefone(txttelefone.Text)
                 End If
@@ -232,9 +231,6 @@ Public Class CadastrodeFuncionarios
                 TipoBcoDados = "POSTGRESQL"
             End If
         End If
-
-
-        Dim Conex As New OleDb.OleDbConnection
 
 
         ConnectionStringempresa = "Provider=Microsoft.Jet.OLEDB.4.0; Data Source=" & App_Path() & "empresa.mdb"
@@ -444,7 +440,6 @@ Public Class CadastrodeFuncionarios
         txtÚltimaFérias.Text = ""
         txtPróximaFérias.Text = ""
 
-        txtPróximaFérias.Text = ""
         txtDataNascto.Text = ""
         txtCPF.Text = ""
 
@@ -479,11 +474,10 @@ Public Class CadastrodeFuncionarios
             End If
 
             cmd = New OleDb.OleDbCommand(Sql, db)
-            cmd.CommandText = Sql
             cmd.ExecuteNonQuery()
             MsgBox("Registro Excluido Com Sucesso.", MsgBoxStyle.Information, "Garmevio")
         Catch ex As Exception
-            MsgBox("Erro ao Excluir Registro da Tabela Vendedores: " & ex.Message.ToString)
+            MsgBox("Erro ao Excluir Registro da Tabela Vendedores: " & ex.Message)
         End Try
         db.Close()
 
@@ -568,7 +562,7 @@ Public Class CadastrodeFuncionarios
                 MsgBox("Registro Salvo Com Sucesso.", MsgBoxStyle.Information, "Garmevio")
                 txtnomecompleto.Focus()
             Catch ex As Exception
-                MsgBox("Erro ao Gravar Dados na Tabela Vendedores: " & ex.Message.ToString, MsgBoxStyle.Critical, "Garmevio")
+                MsgBox("Erro ao Gravar Dados na Tabela Vendedores: " & ex.Message, MsgBoxStyle.Critical, "Garmevio")
             Finally
                 Conexao.Close()
             End Try
@@ -607,7 +601,7 @@ Public Class CadastrodeFuncionarios
                 MsgBox("Registro Atualizado Com Sucesso.", MsgBoxStyle.Information, "Garmevio")
                 txtnomecompleto.Focus()
             Catch ex As Exception
-                MsgBox("Erro ao Gravar Dados na Tabela Vendedores: " & ex.Message.ToString, MsgBoxStyle.Critical, "Garmevio")
+                MsgBox("Erro ao Gravar Dados na Tabela Vendedores: " & ex.Message, MsgBoxStyle.Critical, "Garmevio")
             Finally
                 Conexao.Close()
             End Try
@@ -656,7 +650,6 @@ Public Class CadastrodeFuncionarios
         If e.KeyChar = Convert.ToChar(Keys.Enter) Then
             ' TiraPontosBarras must be "Telefone1" before the call, or TirarEspacosTel1 stays
             ' empty and both length checks pass.
-            TiraPontosBarras = ""
             TiraPontosBarras = "Telefone1"
             EliminaPontoseBarras(txttelefone.Text)
 
@@ -698,10 +691,8 @@ Public Class CadastrodeFuncionarios
     ''' </summary>
     Public Function FormataTelefone(Telefone As String) As String
         If TipoTelefone = "Telefone1" Then
-            TiraPontosBarras = ""
             TiraPontosBarras = "Telefone1"
             EliminaPontoseBarras(txttelefone.Text)
-            Telefone = ""
             Telefone = TirarEspacosTel1
             If Len(TirarEspacosTel1) = 8 Then
                 Telefone = "000" & Mid(Telefone, 1, 8)
